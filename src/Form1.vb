@@ -3,7 +3,7 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        ' Items are never cleared, so each click appends another full set of rows.
+        ListView1.Items.Clear()
         ListView1.View = View.Details
         ListView1.GridLines = True
         ListView1.FullRowSelect = True
@@ -43,15 +43,14 @@ Public Class Form1
                 If Install = "" Then 'no install info, must be later.
 
                     Scanning(0) = "Microsoft NET. Framework"
-                    ' There is no separator, so "v3.5" and "3.5.30729" show as "v3.53.5.30729".
-                    Scanning(1) = sNDPKey & Build
+                    Scanning(1) = sNDPKey & "  " & Build
 
                     lvi = New ListViewItem(Scanning)
                     ListView1.Items.Add(lvi)
 
                 ElseIf ServicePack <> "" AndAlso Install = "1" Then
                     Scanning(0) = "Microsoft NET. Framework"
-                    Scanning(1) = sNDPKey & Build & "  SP" & ServicePack
+                    Scanning(1) = sNDPKey & "  " & Build & "  SP" & ServicePack
                     lvi = New ListViewItem(Scanning)
                     ListView1.Items.Add(lvi)
                 End If
@@ -68,7 +67,7 @@ Public Class Form1
                         Install = ccKey.GetValue("Install", "").ToString()
 
                         If Install = "" Then 'no install info, must be later.
-                            Scanning(1) = sNDPKey & Build
+                            Scanning(1) = sNDPKey & "  " & Build
                             lvi = New ListViewItem(Scanning)
                             ListView1.Items.Add(lvi)
                             ' A plain string fills only the first column, so these rows carry the
@@ -76,7 +75,7 @@ Public Class Form1
                             ListView1.Items.Add(sNDPKey & "  " & Build)
 
                         ElseIf ServicePack <> "" AndAlso Install = "1" Then
-                            Scanning(1) = sSubKey & Build & "  SP" & ServicePack
+                            Scanning(1) = sSubKey & "  " & Build & "  SP" & ServicePack
                             lvi = New ListViewItem(Scanning)
                             ListView1.Items.Add(lvi)
                             ListView1.Items.Add("Microsoft NET. Framework " & sNDPKey & " " & sSubKey & "  " & Build & "  SP" & ServicePack)
