@@ -60,34 +60,29 @@ Public Class Form1
                     For Each sSubKey In NDPKey.GetSubKeyNames()
                         Dim ccKey As Microsoft.Win32.RegistryKey = NDPKey.OpenSubKey(sSubKey)
                         Build = CType(ccKey.GetValue("Version", ""), String)
-                        ' Without a Version here, ServicePack keeps the value from the parent key
-                        ' or an earlier subkey.
-                        If Build <> "" Then _
-                            ServicePack = ccKey.GetValue("SP", "").ToString()
+                        ServicePack = ccKey.GetValue("SP", "").ToString()
                         Install = ccKey.GetValue("Install", "").ToString()
 
                         If Install = "" Then 'no install info, must be later.
                             Scanning(1) = sNDPKey & "  " & Build
                             lvi = New ListViewItem(Scanning)
                             ListView1.Items.Add(lvi)
-                            ' A plain string fills only the first column, so these rows carry the
-                            ' whole description there.
-                            ListView1.Items.Add(sNDPKey & "  " & Build)
 
                         ElseIf ServicePack <> "" AndAlso Install = "1" Then
-                            Scanning(1) = sSubKey & "  " & Build & "  SP" & ServicePack
-                            lvi = New ListViewItem(Scanning)
-                            ListView1.Items.Add(lvi)
                             ListView1.Items.Add("Microsoft NET. Framework " & sNDPKey & " " & sSubKey & "  " & Build & "  SP" & ServicePack)
                         ElseIf Install = "1" Then
 
                             ListView1.Items.Add("Microsoft NET. Framework " & sNDPKey & " " & sSubKey & "  " & Build)
                         End If
+                        ccKey.Close()
                     Next
 
                 End If
+                NDPKey.Close()
             End If
         Next
+        FWKEY.Close()
+        BaseKey.Close()
 
     End Sub
 

@@ -24,6 +24,7 @@ Public Class Form1Tests
             v4.SetValue("Version", "4.0.30319")
             v4.SetValue("Install", 1)
         Next
+        ndp.CreateSubKey("v4\full").SetValue("SP", 0)
         ndp.CreateSubKey("CDF").SetValue("Install", 1)
         Dim notInstalled As RegistryKey = ndp.CreateSubKey("v1.1.4322")
         notInstalled.SetValue("Version", "1.1.4322.573")
@@ -33,7 +34,7 @@ Public Class Form1Tests
         form.Show()
         Dim expected As String() = {
             "Microsoft NET. Framework v4 client  4.0.30319",
-            "Microsoft NET. Framework v4 full  4.0.30319",
+            "Microsoft NET. Framework v4 full  4.0.30319  SP0",
             "Microsoft NET. Framework|v2.0.50727  2.0.50727.4927  SP2||",
             "Microsoft NET. Framework|v4  ||"}
         For click As Integer = 1 To 2
